@@ -1,0 +1,4 @@
+Public Class help
+    Inherits System.Web.UI.Page
+
+End Class

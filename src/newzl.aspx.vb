@@ -1,0 +1,4 @@
+Public Class newzl
+    Inherits System.Web.UI.Page
+
+End Class
