@@ -1,0 +1,4 @@
+Public Class foot
+    Inherits System.Web.UI.UserControl
+
+End Class

@@ -1,0 +1,64 @@
+Imports System.IO
+Imports System.Net
+Imports System.Net.Http
+Imports System.Text.RegularExpressions
+Imports Xunit
+
+''' <summary>Starts the built site through start.sh on a port of its own and stops it after the tests.</summary>
+Public Class Site
+    Implements IDisposable
+
+    Public Shared ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppContext.BaseDirectory, "..", "..", "..", ".."))
+    Public Shared ReadOnly Address As New Uri("http://127.0.0.1:18080/")
+    Private ReadOnly server As Process
+
+    Public Sub New()
+        server = Process.Start(New ProcessStartInfo("bash", {Path.Combine(Root, "start.sh"), Address.Port.ToString()}) With {.RedirectStandardOutput = True})
+        Dim browser As New Browser()
+        For i = 1 To 120
+            Try
+                If browser.Get("help.aspx").StatusCode = HttpStatusCode.OK Then Return
+            Catch ex As HttpRequestException
+            End Try
+            Threading.Thread.Sleep(500)
+        Next
+        Dispose()
+        Throw New TimeoutException("the site did not answer")
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        server.Kill(True)
+    End Sub
+End Class
+
+<CollectionDefinition("site")>
+Public Class SiteCollection
+    Implements ICollectionFixture(Of Site)
+End Class
+
+''' <summary>One user: keeps cookies, follows no redirect, and posts a page back with the hidden state of the page it got last.</summary>
+Public Class Browser
+    Public ReadOnly Cookies As New CookieContainer()
+    Private ReadOnly client As New HttpClient(New HttpClientHandler With {.CookieContainer = Cookies, .AllowAutoRedirect = False}) With {.BaseAddress = Site.Address}
+    Public Property Html As String
+
+    Public Function [Get](page As String) As HttpResponseMessage
+        Return Keep(client.GetAsync(page).Result)
+    End Function
+
+    Public Function Post(page As String, ParamArray fields As String()) As HttpResponseMessage
+        Dim form As New List(Of KeyValuePair(Of String, String))
+        For Each hidden As Match In Regex.Matches(Html, "name=""(__\w+)""[^>]*value=""([^""]*)""")
+            form.Add(KeyValuePair.Create(hidden.Groups(1).Value, hidden.Groups(2).Value))
+        Next
+        For i = 0 To fields.Length - 1 Step 2
+            form.Add(KeyValuePair.Create(fields(i), fields(i + 1)))
+        Next
+        Return Keep(client.PostAsync(page, New FormUrlEncodedContent(form)).Result)
+    End Function
+
+    Private Function Keep(response As HttpResponseMessage) As HttpResponseMessage
+        Html = response.Content.ReadAsStringAsync().Result
+        Return response
+    End Function
+End Class
