@@ -5,6 +5,7 @@ set -eu
 port=${1:-8080}
 site=$(cd "$(dirname "$0")/src" && pwd)
 run=$(mktemp -d)
+[ -f "$site/App_Data/database.mdb" ] || sqlite3 "$site/App_Data/database.mdb" < "$site/App_Data/database.sql"
 cat > "$run/nginx.conf" <<EOF
 pid $run/nginx.pid;
 error_log $run/error.log;

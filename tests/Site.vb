@@ -2,6 +2,7 @@ Imports System.IO
 Imports System.Net
 Imports System.Net.Http
 Imports System.Text.RegularExpressions
+Imports Microsoft.Data.Sqlite
 Imports Xunit
 
 ''' <summary>Starts the built site through start.sh on a port of its own and stops it after the tests.</summary>
@@ -26,6 +27,19 @@ Public Class Site
         Throw New TimeoutException("the site did not answer")
     End Sub
 
+    ''' <summary>Runs SQL on the site's database with @p0, @p1… bound to values; returns the first column of the first row.</summary>
+    Public Shared Function Sql(text As String, ParamArray values As Object()) As Object
+        Using connection As New SqliteConnection("Data Source=" & Path.Combine(Root, "src", "App_Data", "database.mdb"))
+            connection.Open()
+            Dim command = connection.CreateCommand()
+            command.CommandText = text
+            For i = 0 To values.Length - 1
+                command.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return command.ExecuteScalar()
+        End Using
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         server.Kill(True)
     End Sub
@@ -47,12 +61,12 @@ Public Class Browser
     End Function
 
     Public Function Post(page As String, ParamArray fields As String()) As HttpResponseMessage
-        Dim form As New List(Of KeyValuePair(Of String, String))
+        Dim form As New Dictionary(Of String, String)
         For Each hidden As Match In Regex.Matches(Html, "name=""(__\w+)""[^>]*value=""([^""]*)""")
-            form.Add(KeyValuePair.Create(hidden.Groups(1).Value, hidden.Groups(2).Value))
+            form(hidden.Groups(1).Value) = hidden.Groups(2).Value
         Next
         For i = 0 To fields.Length - 1 Step 2
-            form.Add(KeyValuePair.Create(fields(i), fields(i + 1)))
+            form(fields(i)) = fields(i + 1)
         Next
         Return Keep(client.PostAsync(page, New FormUrlEncodedContent(form)).Result)
     End Function
