@@ -14,7 +14,7 @@ Public Class Site
     Private ReadOnly server As Process
 
     Public Sub New()
-        server = Process.Start(New ProcessStartInfo("bash", {Path.Combine(Root, "start.sh"), Address.Port.ToString()}) With {.RedirectStandardOutput = True})
+        server = Process.Start("bash", {Path.Combine(Root, "start.sh"), Address.Port.ToString()})
         Dim browser As New Browser()
         For i = 1 To 120
             Try
