@@ -8,10 +8,7 @@ Namespace System.Data.OleDb
     Public Class OleDbConnection
         Friend ReadOnly Sqlite As New SqliteConnection()
 
-        Public Property ConnectionString As String
-            Get
-                Return Sqlite.ConnectionString
-            End Get
+        Public WriteOnly Property ConnectionString As String
             Set(value As String)
                 Sqlite.ConnectionString = value
             End Set
@@ -28,31 +25,20 @@ Namespace System.Data.OleDb
 
     Public Class OleDbCommand
         Private ReadOnly sqlite As New SqliteCommand()
-        Private m_connection As OleDbConnection
 
-        Public Property Connection As OleDbConnection
-            Get
-                Return m_connection
-            End Get
+        Public WriteOnly Property Connection As OleDbConnection
             Set(value As OleDbConnection)
-                m_connection = value
                 sqlite.Connection = value.Sqlite
             End Set
         End Property
 
-        Public Property CommandType As CommandType
-            Get
-                Return sqlite.CommandType
-            End Get
+        Public WriteOnly Property CommandType As CommandType
             Set(value As CommandType)
                 sqlite.CommandType = value
             End Set
         End Property
 
-        Public Property CommandText As String
-            Get
-                Return sqlite.CommandText
-            End Get
+        Public WriteOnly Property CommandText As String
             Set(value As String)
                 sqlite.CommandText = value
             End Set
