@@ -10,21 +10,24 @@ Partial Public Class login
         Dim myreader As OleDbDataReader
         myconn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source = " & Server.MapPath("App_Data/database.mdb")
         myconn.Open()
-        mycmd.Connection = myconn
-        mycmd.CommandType = CommandType.Text
-        mycmd.CommandText = "select * from adminlogin where user=? and passwd=?"
-        mycmd.Parameters.AddWithValue("@user", TextBox1.Text)
-        mycmd.Parameters.AddWithValue("@passwd", FormsAuthentication.HashPasswordForStoringInConfigFile(TextBox2.Text, "sha1"))
-        myreader = mycmd.ExecuteReader()
-        If myreader.Read = False Then
-            Response.Write("管理员ID或者密码错误")
-        Else
-            Session("master") = Session("user")
+        Try
+            mycmd.Connection = myconn
+            mycmd.CommandType = CommandType.Text
+            mycmd.CommandText = "select * from adminlogin where user=? and passwd=?"
+            mycmd.Parameters.AddWithValue("@user", TextBox1.Text)
+            mycmd.Parameters.AddWithValue("@passwd", FormsAuthentication.HashPasswordForStoringInConfigFile(TextBox2.Text, "sha1"))
+            myreader = mycmd.ExecuteReader()
+            If myreader.Read = False Then
+                Response.Write("管理员ID或者密码错误")
+            Else
+                Session("master") = Session("user")
 
-            FormsAuthentication.RedirectFromLoginPage(TextBox1.Text, True)
+                FormsAuthentication.RedirectFromLoginPage(TextBox1.Text, True)
 
 
-        End If
-        myconn.Close()
+            End If
+        Finally
+            myconn.Close()
+        End Try
     End Sub
 End Class

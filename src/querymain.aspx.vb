@@ -10,7 +10,7 @@ Public Class querymain
         Else
             Dim m_content As String = TextBox1.Text
             ' The results page gets the keyword as the content query value.
-            Response.Redirect("querymh.aspx?content=" & m_content)
+            Response.Redirect("querymh.aspx?content=" & Server.UrlEncode(m_content))
         End If
     End Sub
 
