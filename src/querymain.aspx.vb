@@ -8,9 +8,8 @@ Public Class querymain
         If TextBox1.Text = "" Then
             Response.Write("输入有误，请重新输入！")
         Else
-            Dim m_content As String = TextBox1.Text
             ' The results page gets the keyword as the content query value.
-            Response.Redirect("querymh.aspx?content=" & Server.UrlEncode(m_content))
+            Response.Redirect("querymh.aspx?content=" & Server.UrlEncode(TextBox1.Text))
         End If
     End Sub
 
